@@ -21,6 +21,8 @@ Public Class Dialog1
             ' With the value at 20 and a mat 300 wide, the frame becomes 340 wide.
             Form1.PictureBox3.Width = TrackBar1.Value * 2 + Form1.PictureBox2.Width
             Form1.PictureBox3.Height = TrackBar1.Value * 2 + Form1.PictureBox2.Height
+            ' CenterImage sizes the frame from Depth, so Depth takes the new width first.
+            Form1.Depth = (Form1.PictureBox3.Width - Form1.PictureBox7.Width) * 0.5
             Form1.CenterImage()
             Form1.Refresh()
         Catch

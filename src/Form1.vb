@@ -146,6 +146,7 @@ Public Class Form1
                 ' Only the first dropped file is used. Image.FromFile keeps the file locked while
                 ' the image lives.
                 DroppedImage = Image.FromFile(s(0))
+                TitleFileNameFullPath = s(0)
             Catch ex As Exception
                 'At here occured by No decodeer, must be shown by mesege with OK, not cancel
                 MessageBox.Show(ex.Message)
@@ -369,7 +370,7 @@ Public Class Form1
 
     Private Sub サイズToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles サイズToolStripMenuItem.Click
         ' Modal, unlike the other windows, which open with Show.
-        Dialog1Pro.ShowDialog()
+        Dialog1.ShowDialog()
     End Sub
 
     Private Sub ヘルプToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ヘルプToolStripMenuItem.Click
@@ -398,11 +399,26 @@ Public Class Form1
     End Sub
 
     Private Sub プロフェッショナルToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dialog1Pro.Show()
+        Dialog1.Show()
     End Sub
 
 #End Region
     '*********Really Drawing Surfaces###########
+
+    ''' <summary>
+    ''' The four sides of the frame, each with its outer edge first (points 0-1) and its inner edge
+    ''' after (points 2-3), as myTexture and linGrBrush read them; then the mat texture.
+    ''' </summary>
+    Private Sub PictureBox3_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+        Dim w As Integer = PictureBox3.Width
+        Dim h As Integer = PictureBox3.Height
+        Dim PointU() As Point = {New Point(0, 0), New Point(w, 0), New Point(w - Depth, Depth), New Point(Depth, Depth)}
+        Dim PointD() As Point = {New Point(w, h), New Point(0, h), New Point(Depth, h - Depth), New Point(w - Depth, h - Depth)}
+        Dim PointL() As Point = {New Point(0, h), New Point(0, 0), New Point(Depth, Depth), New Point(Depth, h - Depth)}
+        Dim PointR() As Point = {New Point(w, 0), New Point(w, h), New Point(w - Depth, h - Depth), New Point(w - Depth, Depth)}
+        DrawTraipzoid(PictureBox3, e, Depth, PointU, PointD, PointL, PointR)
+        AddMatTexture()
+    End Sub
 
     Private Sub DrawTraipzoid(ByVal box As PictureBox, ByVal e As System.Windows.Forms.PaintEventArgs, ByVal Depth As Integer, ByVal PointU() As Point, ByVal PointD() As Point, ByVal PointL() As Point, ByVal PointR() As Point)
         '//////////////////////////////////////////

@@ -1,0 +1,4 @@
+' TEMPORARY placeholder, replaced by the real form.
+Public Class Form7
+    Inherits System.Windows.Forms.Form
+End Class
