@@ -1,4 +1,10 @@
-' TEMPORARY placeholder, replaced by the real form.
+''' <summary>
+''' Help on choosing the frame and mat colours, shown by the help button of the ColorDialog that
+''' Form1.ShowColorDialog opens.
+''' </summary>
 Public Class Dialog4
-    Inherits System.Windows.Forms.Form
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Close()
+    End Sub
 End Class

@@ -410,7 +410,7 @@ Public Class Form6
             ' Bitmap.FromFile keeps the file open until the image is disposed. Working on a clone
             ' and disposing bm1 leaves the file free for a later reload by Button2.
             Dim bm1 As Image = CType(Bitmap.FromFile(strFile), Bitmap)
-            Dim rect As New Rectangle(0, 0, bm1.Width - 1, bm1.Height - 1)
+            Dim rect As New Rectangle(0, 0, bm1.Width, bm1.Height)
             ' Cloning into Format32bppArgb gives a non-indexed bitmap. This matters because
             ' GetPixel/SetPixel edits and Graphics.FromImage both need one, and a GIF or 8-bit BMP
             ' may load as indexed.
