@@ -24,27 +24,20 @@ Public Class Dialog2
         End Try
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Try
-            Form1.PictureBox3.BackColor = PictureBox2.BackColor
-            Form1.Refresh()
-        Catch
-            MessageBox.Show(Err.Description)
-        End Try
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click, Button2.Click, Button3.Click
+        PutColor(sender, PictureBox2.BackColor)
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    ''' <summary>
+    ''' Button1, 2 or 3 of this window or of Form5 puts the colour on the frame, mat 1 or mat 2.
+    ''' </summary>
+    Friend Shared Sub PutColor(ByVal button As Button, ByVal c As Color)
         Try
-            Form1.PictureBox2.BackColor = PictureBox2.BackColor
-            Form1.Refresh()
-        Catch
-            MessageBox.Show(Err.Description)
-        End Try
-    End Sub
-
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        Try
-            Form1.PictureBox4.BackColor = PictureBox2.BackColor
+            Select Case button.Name
+                Case "Button1" : Form1.PictureBox3.BackColor = c
+                Case "Button2" : Form1.PictureBox2.BackColor = c
+                Case "Button3" : Form1.PictureBox4.BackColor = c
+            End Select
             Form1.Refresh()
         Catch
             MessageBox.Show(Err.Description)

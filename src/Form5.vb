@@ -28,30 +28,7 @@ Public Class Form5
         End Using
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Try
-            Form1.PictureBox3.BackColor = PictureBox1.BackColor
-            Form1.Refresh()
-        Catch
-            MessageBox.Show(Err.Description)
-        End Try
-    End Sub
-
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        Try
-            Form1.PictureBox2.BackColor = PictureBox1.BackColor
-            Form1.Refresh()
-        Catch
-            MessageBox.Show(Err.Description)
-        End Try
-    End Sub
-
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        Try
-            Form1.PictureBox4.BackColor = PictureBox1.BackColor
-            Form1.Refresh()
-        Catch
-            MessageBox.Show(Err.Description)
-        End Try
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click, Button2.Click, Button3.Click
+        Dialog2.PutColor(sender, PictureBox1.BackColor)
     End Sub
 End Class
