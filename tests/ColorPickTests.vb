@@ -1,12 +1,4 @@
 Public Class ColorPickTests
-    ''' <summary>
-    ''' Raises a left click on the control at x, y, as Windows Forms does for a real click.
-    ''' </summary>
-    Private Sub ClickAt(ByVal c As Control, ByVal x As Integer, ByVal y As Integer)
-        GetType(Control).GetMethod("OnMouseClick", System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance) _
-            .Invoke(c, New Object() {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
-    End Sub
-
     <Fact>
     Sub ClickOnThePictureTakesThatPixelAndMat2PutsItOnPictureBox4()
         Dim f As Form1 = NewMainForm()
@@ -24,7 +16,7 @@ Public Class ColorPickTests
         Application.DoEvents()
         Assert.Equal(bm.Size, d.PictureBox1.Size)
 
-        ClickAt(d.PictureBox1, 700, 500)
+        Raise(d.PictureBox1, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 700, 500, 0))
         Assert.Equal(c.ToArgb(), d.PictureBox2.BackColor.ToArgb())
         Assert.Equal("R 200" & vbCrLf & "G 100" & vbCrLf & "B 50", d.Label1.Text)
 
