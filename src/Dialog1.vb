@@ -75,11 +75,11 @@ Public Class Dialog1
             ' assignment also raises ValueChanged, which resizes Form1's boxes again from the
             ' clamped value.
             If w <= TrackBar3.Minimum Then TrackBar3.Value = TrackBar3.Minimum Else _
-                If w > TrackBar3.Maximum Then TrackBar3.Value = TrackBar3.Maximum Else : TrackBar3.Value = w
+                If w > TrackBar3.Maximum Then TrackBar3.Value = TrackBar3.Maximum Else TrackBar3.Value = w
 
             Dim h As Integer = (Form1.PictureBox2.Height - Form1.PictureBox1.Height) * (1 / 2)
             If h <= TrackBar4.Minimum Then TrackBar4.Value = TrackBar4.Minimum Else _
-                If h > TrackBar4.Maximum Then TrackBar4.Value = TrackBar4.Maximum Else : TrackBar4.Value = h
+                If h > TrackBar4.Maximum Then TrackBar4.Value = TrackBar4.Maximum Else TrackBar4.Value = h
             ' 画像のサイズ
             With Form1.PictureBox1
                 Dim size As Integer
@@ -87,7 +87,7 @@ Public Class Dialog1
                 ' it.
                 If .Width < .Height Then size = .Width Else size = .Height
                 If (size <= TrackBar2.Minimum) Then TrackBar2.Value = TrackBar2.Minimum Else _
-                    If size > TrackBar2.Maximum Then TrackBar2.Value = TrackBar2.Maximum Else : TrackBar2.Value = size
+                    If size > TrackBar2.Maximum Then TrackBar2.Value = TrackBar2.Maximum Else TrackBar2.Value = size
             End With
             If Form1.PictureBox1.Image IsNot Nothing Then PictureBox1.Image = Form1.PictureBox1.Image
         Catch

@@ -39,4 +39,25 @@ Public Class Dialog1Tests
         Assert.Equal(f.PictureBox3.Height + 100, f.Height)
         d.Close()
     End Sub
+
+    <Fact>
+    Sub APortraitPictureOpensTheDialogWithTheMatSliderAtItsEndAndTheRestLoaded()
+        Dim f As Form1 = NewMainForm()
+        DropFile(f, SavePicture("portrait.png", 300, 400, Color.Green))
+        Assert.True(f.PictureBox2.Width - f.PictureBox1.Width > 200)
+        ' An error box from Load is clicked away, so that the test fails instead of waiting.
+        Dim t As New Timer With {.Interval = 500}
+        AddHandler t.Tick, Sub()
+                               For Each w As Form In New ArrayList(Application.OpenForms)
+                                   If w.Modal Then w.Close()
+                               Next
+                           End Sub
+        t.Start()
+        Dim d As Dialog1 = OpenSizeDialog()
+        t.Stop()
+        Assert.Equal(d.TrackBar3.Maximum, d.TrackBar3.Value)
+        Assert.Equal(f.PictureBox1.Width, d.TrackBar2.Value)
+        Assert.Same(f.PictureBox1.Image, d.PictureBox1.Image)
+        d.Close()
+    End Sub
 End Class
