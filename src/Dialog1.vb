@@ -127,7 +127,8 @@ Public Class Dialog1
             Form1.Height = Form1.PictureBox3.Height + 100
             If Form1.PictureBox1.Width > Form1.PictureBox3.Width Then
                 Form1.Width = Form1.PictureBox1.Width + 100
-            ElseIf Form1.PictureBox1.Height > Form1.PictureBox3.Height Then
+            End If
+            If Form1.PictureBox1.Height > Form1.PictureBox3.Height Then
                 Form1.Height = Form1.PictureBox1.Height + 100
             End If
             Form1.CenterImage()

@@ -74,8 +74,8 @@ Public Class Form1
 
 
     ''' <summary>
-    ''' While DroppedImage is set, every repaint puts it back into PictureBox1 and resizes the box,
-    ''' also over an image loaded later from the menu.
+    ''' While DroppedImage is set, every repaint puts it back into PictureBox1 and resizes the box.
+    ''' An import from the menu clears it.
     ''' </summary>
     Protected Overrides Sub OnPaint(ByVal e As System.Windows.Forms.PaintEventArgs)
         MyBase.OnPaint(e)
@@ -147,6 +147,7 @@ Public Class Form1
                 ' the image lives.
                 DroppedImage = Image.FromFile(s(0))
                 TitleFileNameFullPath = s(0)
+                myFileName = s(0)
             Catch ex As Exception
                 'At here occured by No decodeer, must be shown by mesege with OK, not cancel
                 MessageBox.Show(ex.Message)
@@ -206,11 +207,16 @@ Public Class Form1
                 If .ShowDialog() = DialogResult.OK Then
                     myFileName = .FileName 'Filename has to kep for Form2
                     PictureBox1.SizeMode = PictureBoxSizeMode.Zoom
+                    ' Image.FromStream needs its stream while the image lives, so the file is
+                    ' copied into a MemoryStream that stays with the image and the file is closed.
                     Using fs As New FileStream(myFileName, FileMode.Open, FileAccess.Read)
-                        ImportedImage = Image.FromStream(fs)
+                        Dim ms As New MemoryStream
+                        fs.CopyTo(ms)
+                        ImportedImage = Image.FromStream(ms)
                         fs.Close()
                     End Using
 
+                    DroppedImage = Nothing
                     PictureBox1.Image = ImportedImage
                     SetBox1Size(ImportedImage)
                     SetImageTitle(myFileName)
@@ -429,6 +435,11 @@ Public Class Form1
         '// and height
         '//////////////////////////////////////////
 
+        ' ImageSet is a 1-based Collection and must hold at least four bitmaps, used for up, down,
+        ' left and right in that order; when it is empty nothing is painted.
+        If ImageSet.Count = 0 Then
+            Exit Sub
+        End If
         Dim myPathU = New System.Drawing.Drawing2D.GraphicsPath
         Dim myPathD = New System.Drawing.Drawing2D.GraphicsPath
         Dim myPathL = New System.Drawing.Drawing2D.GraphicsPath
@@ -437,12 +448,6 @@ Public Class Form1
         myPathD.AddLines((PointD))
         myPathL.AddLines((PointL))
         myPathR.AddLines((PointR))
-
-        ' ImageSet is a 1-based Collection and must hold at least four bitmaps, used for up, down,
-        ' left and right in that order; when it is empty nothing is painted.
-        If ImageSet.Count = 0 Then
-            Exit Sub
-        End If
         Dim Path1 As System.Drawing.TextureBrush = myTexture(ImageSet(1), PointU)
         Dim Path2 As System.Drawing.TextureBrush = myTexture(ImageSet(2), PointD)
         Dim Path3 As System.Drawing.TextureBrush = myTexture(ImageSet(3), PointL)
@@ -458,17 +463,14 @@ Public Class Form1
         e.Graphics.FillPath(Path2, myPathD)
         e.Graphics.FillPath(Path3, myPathL)
         e.Graphics.FillPath(Path4, myPathR)
-        If CoverBrush Is Nothing Then
-            Exit Sub
+        If CoverBrush IsNot Nothing Then
+            ' Painted after the textures, so a translucent CoverBrush tints them rather than hiding
+            ' them.
+            e.Graphics.FillPath(CoverBrush, myPathU)
+            e.Graphics.FillPath(CoverBrush, myPathD)
+            e.Graphics.FillPath(CoverBrush, myPathL)
+            e.Graphics.FillPath(CoverBrush, myPathR)
         End If
-
-
-        ' Painted after the textures, so a translucent CoverBrush tints them rather than hiding
-        ' them.
-        e.Graphics.FillPath(CoverBrush, myPathU)
-        e.Graphics.FillPath(CoverBrush, myPathD)
-        e.Graphics.FillPath(CoverBrush, myPathL)
-        e.Graphics.FillPath(CoverBrush, myPathR)
 
 
         Path1.Dispose()
@@ -480,6 +482,10 @@ Public Class Form1
         Path6.Dispose()
         Path7.Dispose()
         Path8.Dispose()
+        myPathU.Dispose()
+        myPathD.Dispose()
+        myPathL.Dispose()
+        myPathR.Dispose()
 
     End Sub
 
@@ -747,6 +753,7 @@ Public Class Form1
             End If
 
             Dim rect As New Rectangle(0, 0, 99, 99)
+            If PictureBox2.Image IsNot Nothing Then PictureBox2.Image.Dispose()
             PictureBox2.Image = CType(New Bitmap(PictureBox2.Width, PictureBox2.Height), Bitmap)
             Dim g As Graphics = Graphics.FromImage(PictureBox2.Image)
             'Casting by TextureBrush Constructor
@@ -896,6 +903,7 @@ Public Class Form1
         BottomPointRev_D.X = TopPointRev_A.X
         BottomPointRev_D.Y = BottomPointRev_G.Y
         ' A fresh bitmap replaces Box.Image on every call, so earlier drawing on the box is lost.
+        If Box.Image IsNot Nothing Then Box.Image.Dispose()
         Box.Image = CType(New Bitmap(Box.Width, Box.Height), Bitmap)
 
         Dim g As Graphics = Graphics.FromImage(Box.Image)
@@ -994,8 +1002,8 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' 100 pixels of margin around PictureBox3. The PictureBox1 height check only runs when its
-    ''' width does not exceed PictureBox3.
+    ''' 100 pixels of margin around PictureBox3, or around PictureBox1 on each side where it is
+    ''' larger.
     ''' </summary>
     Public Sub FitWindowSize()
         Try
@@ -1004,7 +1012,8 @@ Public Class Form1
 
             If PictureBox1.Width > PictureBox3.Width Then
                 Me.Width = PictureBox1.Width + 100
-            ElseIf PictureBox1.Height > PictureBox3.Height Then
+            End If
+            If PictureBox1.Height > PictureBox3.Height Then
                 Me.Height = PictureBox1.Height + 100
             End If
             CenterImage()

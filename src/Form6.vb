@@ -447,10 +447,10 @@ Public Class Form6
             If ClpObj.GetDataPresent(DataFormats.Bitmap) Then
                 Dim myBitmap As Bitmap = _
                 CType(ClpObj.GetData(DataFormats.Bitmap), Bitmap)
-                ' The clipboard image is written to a file so Importedtexture has a path for
-                ' Button2 to reload, and ConvertImage turns it into the same 32bppArgb form as a
-                ' file import.
-                Dim strFilePath As String = "C:\myImage.bmp"
+                ' The clipboard image is written to a file in the temporary folder so
+                ' Importedtexture has a path for Button2 to reload, and ConvertImage turns it into
+                ' the same 32bppArgb form as a file import.
+                Dim strFilePath As String = IO.Path.Combine(IO.Path.GetTempPath(), "myImage.bmp")
                 myBitmap.Save(strFilePath)
                 Form1.Importedtexture = strFilePath
                 Application.DoEvents()
@@ -500,8 +500,7 @@ Public Class Form6
         Handles PictureBox1.MouseDown
         '　切り取り範囲を指示する
         If isClipRectExists = False Then
-            ' The backup is taken only on the first press. Later presses reuse it, so the blue
-            ' outline drawn into the image on MouseUp never reaches the clipped result.
+            ' A copy of the image as it was at the first press; DoClipping releases it.
             bkpBitmap = CType(PictureBox1.Image.Clone, Bitmap)
         End If
         ' AutoSize shows the image unscaled at the picture box origin, so client coordinates equal
@@ -514,8 +513,6 @@ Public Class Form6
         ByVal sender As Object, _
         ByVal e As System.Windows.Forms.MouseEventArgs) _
         Handles PictureBox1.MouseUp
-        Dim g As Graphics = Graphics.FromImage(PictureBox1.Image)
-        Dim p As Pen = New Pen(Brushes.DeepSkyBlue)
         Dim endPoint As Point = PictureBox1.PointToClient(Control.MousePosition)
 
         ' The size is end minus start, so the drag must run down and to the right of the press
@@ -525,18 +522,23 @@ Public Class Form6
         ClippingRect.Width = endPoint.X - startPoint.X
         ClippingRect.Height = endPoint.Y - startPoint.Y
 
-        ' The outline is painted into the image pixels themselves. DoClipping therefore has to cut
-        ' from bkpBitmap, not from PictureBox1.Image.
-        g.DrawRectangle(p, ClippingRect)
-        g.Dispose()
+        ' PictureBox1_Paint draws the outline over the image, so the image, which may also be
+        ' Form1.MattTexture, keeps its pixels.
         PictureBox1.Invalidate()
         Me.Cursor = Cursors.Default
         isClipRectExists = True
     End Sub
+
+    Private Sub PictureBox1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox1.Paint
+        If isClipRectExists Then
+            e.Graphics.DrawRectangle(Pens.DeepSkyBlue, ClippingRect)
+        End If
+    End Sub
     Private Sub DoClipping()
         Try
+            ' Cut from the image as it is now, after any rotation or scaling since the selection.
             PictureBox1.Image = _
-                CType(bkpBitmap.Clone(ClippingRect, Imaging.PixelFormat.Format32bppArgb), Bitmap)
+                CType(CType(PictureBox1.Image, Bitmap).Clone(ClippingRect, Imaging.PixelFormat.Format32bppArgb), Bitmap)
             Form1.MattTexture = CType(PictureBox1.Image, Bitmap)
             bkpBitmap.Dispose()
             PictureBox1.Invalidate()

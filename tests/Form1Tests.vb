@@ -13,6 +13,8 @@ Public Class Form1Tests
     <Fact>
     Sub ImportingAPictureSizesItsBoxAndTitlesTheWindow()
         Dim f As Form1 = NewMainForm()
+        ' A picture dropped before stays behind the imported one.
+        DropFile(f, SavePicture("dropped.png", 100, 100, Color.Blue))
         Dim path As String = SavePicture("import.png", 300, 100, Color.Red)
         AnswerFileDialog(f.OpenFileDialog1, path)
         f.画像の取り込みToolStripMenuItem.PerformClick()

@@ -17,14 +17,26 @@ Public Class Form6Tests
         Dim f As Form1 = NewMainForm()
         Dim d As Form6 = OpenTextureWindow(f)
         Dim brown As Color = Color.FromArgb(200, 100, 50)
-        AnswerFileDialog(d.OpenFileDialog1, SavePicture("texture.png", 40, 30, brown))
+        ' Brown on the left, green on the right.
+        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), "halves.png")
+        Using bm As New Bitmap(40, 30), g As Graphics = Graphics.FromImage(bm)
+            g.Clear(brown)
+            g.FillRectangle(Brushes.Green, 20, 0, 20, 30)
+            bm.Save(path, Imaging.ImageFormat.Png)
+        End Using
+        AnswerFileDialog(d.OpenFileDialog1, path)
         d.Button6.PerformClick()
         Assert.Equal(New Size(40, 30), f.MattTexture.Size)
-        Assert.Equal(brown.ToArgb(), f.MattTexture.GetPixel(39, 29).ToArgb())
+        Assert.Equal(Color.Green.ToArgb(), f.MattTexture.GetPixel(39, 29).ToArgb())
+        ' The selection's outline is not part of the texture.
         Drag(d.PictureBox1, New Point(5, 5), New Point(25, 15))
+        Assert.Equal(brown.ToArgb(), f.MattTexture.GetPixel(5, 5).ToArgb())
+        ' Turned after the selection, the brown half is on top, and the clip is cut from it.
+        d.Button9.PerformClick()
         d.Button1.PerformClick()
         Assert.Equal(New Size(20, 10), f.MattTexture.Size)
         Assert.Equal(brown.ToArgb(), f.MattTexture.GetPixel(0, 0).ToArgb())
+        Assert.Equal(brown.ToArgb(), f.MattTexture.GetPixel(19, 9).ToArgb())
         d.Button9.PerformClick()
         Assert.Equal(New Size(10, 20), f.MattTexture.Size)
         d.TrackBar5.Value = 100
