@@ -4,7 +4,6 @@ Public Class Form6
     Dim startPoint As Point
     Dim ClippingRect As Rectangle
     Dim isClipRectExists As Boolean
-    Dim bkpBitmap As Bitmap
     Dim ratio As Double
     Private myMattBitmap As Bitmap
     Private myAlpha As Byte
@@ -499,10 +498,6 @@ Public Class Form6
         ByVal e As System.Windows.Forms.MouseEventArgs) _
         Handles PictureBox1.MouseDown
         '　切り取り範囲を指示する
-        If isClipRectExists = False Then
-            ' A copy of the image as it was at the first press; DoClipping releases it.
-            bkpBitmap = CType(PictureBox1.Image.Clone, Bitmap)
-        End If
         ' AutoSize shows the image unscaled at the picture box origin, so client coordinates equal
         ' image pixel coordinates, even when Panel3 is scrolled.
         startPoint = PictureBox1.PointToClient(Control.MousePosition)
@@ -540,9 +535,8 @@ Public Class Form6
             PictureBox1.Image = _
                 CType(CType(PictureBox1.Image, Bitmap).Clone(ClippingRect, Imaging.PixelFormat.Format32bppArgb), Bitmap)
             Form1.MattTexture = CType(PictureBox1.Image, Bitmap)
-            bkpBitmap.Dispose()
             PictureBox1.Invalidate()
-            ' Clearing the flag makes the next press take a fresh backup of the clipped image.
+            ' Clearing the flag takes the outline off the clipped image.
             isClipRectExists = False
         Catch
             MessageBox.Show(Err.Description)
