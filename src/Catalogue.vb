@@ -33,7 +33,7 @@ Public Class Catalogue
             Using bm1 As New Bitmap(System.IO.Path.Combine(myFolder, CStr(ListBox1.SelectedItem)))
                 PictureBox1.Image = New Bitmap(bm1)
             End Using
-            ' 1 top, 2 bottom, 3 left, 4 right, as DrawTraipzoid reads them. ImageSet gets its own
+            ' 1 top, 2 bottom, 3 left, 4 right, as DrawTrapezoids reads them. ImageSet gets its own
             ' copies so Dialog7 can replace them while InitalImageset stays as loaded.
             Form1.InitalImageset = New Collection
             Form1.ImageSet = New Collection

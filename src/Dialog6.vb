@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Tints the catalogue frame: Form1.CoverBrush is Form1.BaseColor at Form1.Alpha, painted over the
-''' textures by DrawTraipzoid; Nothing leaves the textures alone.
+''' textures by DrawTrapezoids; Nothing leaves the textures alone.
 ''' </summary>
 Public Class Dialog6
 

@@ -5,7 +5,7 @@ Public Class Form1
     Inherits System.Windows.Forms.Form
 
 #Region "Variables"
-    Dim III As Long
+    Dim AddMatTextureCalls As Long
 
     Private ImportedImage As Image
     Private WithEvents cd As New ColorDialog
@@ -422,11 +422,11 @@ Public Class Form1
         Dim PointD() As Point = {New Point(w, h), New Point(0, h), New Point(Depth, h - Depth), New Point(w - Depth, h - Depth)}
         Dim PointL() As Point = {New Point(0, h), New Point(0, 0), New Point(Depth, Depth), New Point(Depth, h - Depth)}
         Dim PointR() As Point = {New Point(w, 0), New Point(w, h), New Point(w - Depth, h - Depth), New Point(w - Depth, Depth)}
-        DrawTraipzoid(PictureBox3, e, Depth, PointU, PointD, PointL, PointR)
+        DrawTrapezoids(PictureBox3, e, Depth, PointU, PointD, PointL, PointR)
         AddMatTexture()
     End Sub
 
-    Private Sub DrawTraipzoid(ByVal box As PictureBox, ByVal e As System.Windows.Forms.PaintEventArgs, ByVal Depth As Integer, ByVal PointU() As Point, ByVal PointD() As Point, ByVal PointL() As Point, ByVal PointR() As Point)
+    Private Sub DrawTrapezoids(ByVal box As PictureBox, ByVal e As System.Windows.Forms.PaintEventArgs, ByVal Depth As Integer, ByVal PointU() As Point, ByVal PointD() As Point, ByVal PointL() As Point, ByVal PointR() As Point)
         '//////////////////////////////////////////
         '// Drawing PictureBox with Texture sur
         '// faces. Inside function: myTexture
@@ -448,21 +448,21 @@ Public Class Form1
         myPathD.AddLines((PointD))
         myPathL.AddLines((PointL))
         myPathR.AddLines((PointR))
-        Dim Path1 As System.Drawing.TextureBrush = myTexture(ImageSet(1), PointU)
-        Dim Path2 As System.Drawing.TextureBrush = myTexture(ImageSet(2), PointD)
-        Dim Path3 As System.Drawing.TextureBrush = myTexture(ImageSet(3), PointL)
-        Dim Path4 As System.Drawing.TextureBrush = myTexture(ImageSet(4), PointR)
-        Dim Path5 As System.Drawing.Drawing2D.LinearGradientBrush = linGrBrush(PointU)
-        Dim Path6 As System.Drawing.Drawing2D.LinearGradientBrush = linGrBrush(PointD)
-        Dim Path7 As System.Drawing.Drawing2D.LinearGradientBrush = linGrBrush(PointL)
-        Dim Path8 As System.Drawing.Drawing2D.LinearGradientBrush = linGrBrush(PointR)
+        Dim BrushU As System.Drawing.TextureBrush = myTexture(ImageSet(1), PointU)
+        Dim BrushD As System.Drawing.TextureBrush = myTexture(ImageSet(2), PointD)
+        Dim BrushL As System.Drawing.TextureBrush = myTexture(ImageSet(3), PointL)
+        Dim BrushR As System.Drawing.TextureBrush = myTexture(ImageSet(4), PointR)
+        Dim GradientU As System.Drawing.Drawing2D.LinearGradientBrush = linGrBrush(PointU)
+        Dim GradientD As System.Drawing.Drawing2D.LinearGradientBrush = linGrBrush(PointD)
+        Dim GradientL As System.Drawing.Drawing2D.LinearGradientBrush = linGrBrush(PointL)
+        Dim GradientR As System.Drawing.Drawing2D.LinearGradientBrush = linGrBrush(PointR)
 
 
         ' Paint the frame.
-        e.Graphics.FillPath(Path1, myPathU)
-        e.Graphics.FillPath(Path2, myPathD)
-        e.Graphics.FillPath(Path3, myPathL)
-        e.Graphics.FillPath(Path4, myPathR)
+        e.Graphics.FillPath(BrushU, myPathU)
+        e.Graphics.FillPath(BrushD, myPathD)
+        e.Graphics.FillPath(BrushL, myPathL)
+        e.Graphics.FillPath(BrushR, myPathR)
         If CoverBrush IsNot Nothing Then
             ' Painted after the textures, so a translucent CoverBrush tints them rather than hiding
             ' them.
@@ -473,15 +473,15 @@ Public Class Form1
         End If
 
 
-        Path1.Dispose()
-        Path2.Dispose()
-        Path3.Dispose()
-        Path4.Dispose()
+        BrushU.Dispose()
+        BrushD.Dispose()
+        BrushL.Dispose()
+        BrushR.Dispose()
 
-        Path5.Dispose()
-        Path6.Dispose()
-        Path7.Dispose()
-        Path8.Dispose()
+        GradientU.Dispose()
+        GradientD.Dispose()
+        GradientL.Dispose()
+        GradientR.Dispose()
         myPathU.Dispose()
         myPathD.Dispose()
         myPathL.Dispose()
@@ -528,8 +528,8 @@ Public Class Form1
 
         Dim matx As New System.Drawing.Drawing2D.Matrix(1.0F, 0.0F, 0.0F, 1.0F, _
                                                         deltaX, deltay)
-        Dim Path As New System.Drawing.TextureBrush(image1)
-        Path.WrapMode = System.Drawing.Drawing2D.WrapMode.Tile
+        Dim brush As New System.Drawing.TextureBrush(image1)
+        brush.WrapMode = System.Drawing.Drawing2D.WrapMode.Tile
 
 
         '/////////////////////////////////////////////
@@ -541,8 +541,8 @@ Public Class Form1
 
         Dim p1 As New Point((points(0).X + points(1).X) * 0.5, (points(0).Y + points(1).Y) * 0.5)
         Dim p2 As New Point((points(2).X + points(3).X) * 0.5, (points(2).Y + points(3).Y) * 0.5)
-        Dim YourTexture As Single
-        Dim myTex2 As Single
+        Dim texScale As Single
+        Dim texShift As Single
 
         ' The side is found from the midpoints of points 0-1 and 2-3: equal X takes the
         ' ImageSet(1) or (2) branch, equal Y the (3) or (4) branch. If neither holds, the brush
@@ -551,57 +551,57 @@ Public Class Form1
             If p1.Y < p2.Y Then
                 ' Scale that makes one tile exactly Depth high. Example: Depth 20 and a 60-pixel
                 ' image give 0.333.
-                YourTexture = CSng(Depth / (ImageSet(1).Height))
-                Path.ScaleTransform(1.0F, YourTexture)
+                texScale = CSng(Depth / (ImageSet(1).Height))
+                brush.ScaleTransform(1.0F, texScale)
             Else
-                Path.RotateTransform(180.0F)
+                brush.RotateTransform(180.0F)
                 ' TextureBrush.Transform returns a copy, so the matrix is changed and then
                 ' assigned back.
-                matx = Path.Transform
+                matx = brush.Transform
 
-                YourTexture = CSng(Depth / (ImageSet(2).Height))
+                texScale = CSng(Depth / (ImageSet(2).Height))
                 ' Shifts the tiles so a tile edge lies on the far edge of PictureBox3 after the
                 ' 180° turn. Example: height 311 and a scaled tile of 20 give a shift of 9.
-                myTex2 = texOffset(Me.PictureBox3.Height, CInt(image1.Height * YourTexture))
-                matx.Translate(0.0F, myTex2)  '//will Move to Right direction + 2.0
-                Path.Transform = matx
-                '//Paht.scaleXform has stored the sequence "ScaletransXform(Scaleing), and move
+                texShift = texOffset(Me.PictureBox3.Height, CInt(image1.Height * texScale))
+                matx.Translate(0.0F, texShift)  '//will Move to Right direction + 2.0
+                brush.Transform = matx
+                '//brush.scaleXform has stored the sequence "ScaletransXform(Scaleing), and move
 
-                Path.ScaleTransform(1.0F, YourTexture)
-                Path.Transform.Translate(0.0F, myTex2)
+                brush.ScaleTransform(1.0F, texScale)
+                brush.Transform.Translate(0.0F, texShift)
 
 
             End If
         ElseIf p1.Y = p2.Y Then
             If p1.X < p2.X Then
 
-                Path.RotateTransform(270.0F)
+                brush.RotateTransform(270.0F)
                 ' ScaleTransform uses prepend order by default, so the scale acts on the texture
                 ' before the rotation and the tile height becomes Depth on every side.
-                YourTexture = CSng(Depth / (ImageSet(3).Height))
-                Path.ScaleTransform(1.0F, YourTexture)
+                texScale = CSng(Depth / (ImageSet(3).Height))
+                brush.ScaleTransform(1.0F, texScale)
 
             Else
-                Path.RotateTransform(90.0F)
-                matx = Path.Transform
+                brush.RotateTransform(90.0F)
+                matx = brush.Transform
 
-                YourTexture = CSng(Depth / (ImageSet(4).Height))
+                texScale = CSng(Depth / (ImageSet(4).Height))
 
                 ' Measured against PictureBox3's width here, where the 180° branch uses its
                 ' height.
-                myTex2 = texOffset(Me.PictureBox3.Width, CInt(image1.Height * YourTexture))
-                matx.Translate(0.0F, myTex2)
-                Path.Transform = matx
-                '//Paht.scaleXform has stored the sequence "ScaletransXform(Scaleing), and move
+                texShift = texOffset(Me.PictureBox3.Width, CInt(image1.Height * texScale))
+                matx.Translate(0.0F, texShift)
+                brush.Transform = matx
+                '//brush.scaleXform has stored the sequence "ScaletransXform(Scaleing), and move
 
-                Path.ScaleTransform(1.0F, YourTexture)
-                Path.Transform.Translate(0.0F, myTex2)
+                brush.ScaleTransform(1.0F, texScale)
+                brush.Transform.Translate(0.0F, texShift)
 
 
             End If
         End If
 
-        Return Path
+        Return brush
 
     End Function
     '//As far as calculating one img of from Div., is okay.
@@ -740,7 +740,7 @@ Public Class Form1
     Public Sub AddMatTexture()
         Try
             ' Counts every call, including those that return early.
-            III += 1
+            AddMatTextureCalls += 1
 
             If Form5.Visible() Then
                 Exit Sub
@@ -793,7 +793,7 @@ Public Class Form1
     ''' Subtracts IDark from each channel and clamps at 0; the result always has alpha 255. Example:
     ''' Indigo (75, 0, 130) with 35 gives (40, 0, 95).
     ''' </summary>
-    Private Function myColor(ByVal OrgColor As Color, ByVal IDark As Byte) As Drawing.Color
+    Private Function DarkenColor(ByVal OrgColor As Color, ByVal IDark As Byte) As Drawing.Color
         Dim rbyte As Byte = OrgColor.R
         Dim gbyte As Byte = OrgColor.G
         Dim bbyte As Byte = OrgColor.B
@@ -825,19 +825,19 @@ Public Class Form1
         ' Parameter order is bottom, right, left, top. With the 255, 220, 160, 100 that
         ' CenterImage passes, the top face is darkened by 155, the right by 35, the left by 95,
         ' and the bottom keeps CutFaceColor. BottomBright must be at least each other value and no
-        ' more than 255 above it, or the Byte argument of myColor overflows.
-        SecColor(0) = myColor(CutFaceColor, BottomBright - TopBright)
-        SecColor(1) = myColor(CutFaceColor, BottomBright - RightBright)
+        ' more than 255 above it, or the Byte argument of DarkenColor overflows.
+        SecColor(0) = DarkenColor(CutFaceColor, BottomBright - TopBright)
+        SecColor(1) = DarkenColor(CutFaceColor, BottomBright - RightBright)
         SecColor(2) = CutFaceColor
-        SecColor(3) = myColor(CutFaceColor, BottomBright - LeftBright)
+        SecColor(3) = DarkenColor(CutFaceColor, BottomBright - LeftBright)
 
-        Dim bMatplnterSign = New SolidBrush(SecColor(0))
+        Dim bMatTopSign = New SolidBrush(SecColor(0))
         Dim bMatRightSign = New SolidBrush(SecColor(1))
         Dim bMatBottomSign = New SolidBrush(SecColor(2))
         Dim bMatLeftSign = New SolidBrush(SecColor(3))
 
         'Color design for the three dimantions of Image.
-        Dim myBrushes() As System.Drawing.Brush = {bMatplnterSign, bMatRightSign, _
+        Dim myBrushes() As System.Drawing.Brush = {bMatTopSign, bMatRightSign, _
                                                    bMatBottomSign, bMatLeftSign}
 
         '**************************************************************************
@@ -851,9 +851,9 @@ Public Class Form1
         BoxMattCut.Left = BoxInside.Left - Iwmatt
 
         ' Drawn after resizing so the new bitmap matches the final box size.
-        mytrangles(BoxMattCut, myBrushes, Iwmatt)
+        DrawCutFaces(BoxMattCut, myBrushes, Iwmatt)
 
-        bMatplnterSign.Dispose()
+        bMatTopSign.Dispose()
         bMatRightSign.Dispose()
         bMatBottomSign.Dispose()
         bMatLeftSign.Dispose()
@@ -864,7 +864,7 @@ Public Class Form1
     ''' <summary>
     ''' myBrushes must be ordered top, right, bottom, left, the same order as SecColor.
     ''' </summary>
-    Public Sub mytrangles(ByVal Box As System.Windows.Forms.PictureBox, ByVal myBrushes() As System.Drawing.Brush, ByVal Iwmatt As Integer)
+    Public Sub DrawCutFaces(ByVal Box As System.Windows.Forms.PictureBox, ByVal myBrushes() As System.Drawing.Brush, ByVal Iwmatt As Integer)
         ' Half the border thickness; 0 for a box without a border.
         Dim ewidth As Single = CSng((Box.Width - Box.ClientSize.Width) / 2)
 
