@@ -194,10 +194,8 @@ Public Class Form1
 
         Try
 
-            Dim myDialog As OpenFileDialog
             Dim InitDir As String = Environment.GetFolderPath(Environment.SpecialFolder.MyPictures)
-            myDialog = OpenFileDialog1
-            With myDialog
+            With OpenFileDialog1
                 .Filter = "画像ァイル(*.jpg,*.bmp,*.gif,*png)|*.jpg;*.bmp;*.gif;*.png|すべてのファイル (*.*)|*.*"
                 .Title = "画像の取り込み"
                 .FileName = ""
@@ -444,10 +442,10 @@ Public Class Form1
         Dim myPathD = New System.Drawing.Drawing2D.GraphicsPath
         Dim myPathL = New System.Drawing.Drawing2D.GraphicsPath
         Dim myPathR = New System.Drawing.Drawing2D.GraphicsPath
-        myPathU.AddLines((PointU))
-        myPathD.AddLines((PointD))
-        myPathL.AddLines((PointL))
-        myPathR.AddLines((PointR))
+        myPathU.AddLines(PointU)
+        myPathD.AddLines(PointD)
+        myPathL.AddLines(PointL)
+        myPathR.AddLines(PointR)
         Dim BrushU As System.Drawing.TextureBrush = myTexture(ImageSet(1), PointU)
         Dim BrushD As System.Drawing.TextureBrush = myTexture(ImageSet(2), PointD)
         Dim BrushL As System.Drawing.TextureBrush = myTexture(ImageSet(3), PointL)
@@ -512,22 +510,17 @@ Public Class Form1
             End If
         End If
 
-        Dim Path = New System.Drawing.Drawing2D.LinearGradientBrush(p1, _
+        Return New System.Drawing.Drawing2D.LinearGradientBrush(p1, _
                                                       p2, _
                                                       Color.FromArgb(255, 255, 0, 0), _
                                                       Color.FromArgb(255, 0, 0, 255))
-
-        Return Path
 
     End Function
 
     Private Function myTexture(ByVal image1 As Bitmap, ByVal points As Point()) As System.Drawing.TextureBrush
         '' Specify an origin for the texture.
-        Dim deltaX As Single
-        Dim deltay As Single
-
         Dim matx As New System.Drawing.Drawing2D.Matrix(1.0F, 0.0F, 0.0F, 1.0F, _
-                                                        deltaX, deltay)
+                                                        0.0F, 0.0F)
         Dim brush As New System.Drawing.TextureBrush(image1)
         brush.WrapMode = System.Drawing.Drawing2D.WrapMode.Tile
 
@@ -752,9 +745,8 @@ Public Class Form1
                 Exit Sub
             End If
 
-            Dim rect As New Rectangle(0, 0, 99, 99)
             If PictureBox2.Image IsNot Nothing Then PictureBox2.Image.Dispose()
-            PictureBox2.Image = CType(New Bitmap(PictureBox2.Width, PictureBox2.Height), Bitmap)
+            PictureBox2.Image = New Bitmap(PictureBox2.Width, PictureBox2.Height)
             Dim g As Graphics = Graphics.FromImage(PictureBox2.Image)
             'Casting by TextureBrush Constructor
             Dim myMatTexture As New TextureBrush(MattTexture)
@@ -809,7 +801,7 @@ Public Class Form1
             bbyte -= IDark
         Else : bbyte = 0
         End If
-        Return Color.FromArgb(CInt(rbyte), CInt(gbyte), CInt(bbyte))
+        Return Color.FromArgb(rbyte, gbyte, bbyte)
     End Function
 
 #Region "Cutting Surface theough"
@@ -904,7 +896,7 @@ Public Class Form1
         BottomPointRev_D.Y = BottomPointRev_G.Y
         ' A fresh bitmap replaces Box.Image on every call, so earlier drawing on the box is lost.
         If Box.Image IsNot Nothing Then Box.Image.Dispose()
-        Box.Image = CType(New Bitmap(Box.Width, Box.Height), Bitmap)
+        Box.Image = New Bitmap(Box.Width, Box.Height)
 
         Dim g As Graphics = Graphics.FromImage(Box.Image)
         '// Path UP
