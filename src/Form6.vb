@@ -55,7 +55,7 @@ Public Class Form6
                 For i = 0 To width - 1 'ピクセルの数かける変換回数
                     For j = 0 To height - 1
                         imgPic = myMattBitmap.GetPixel(i, j)
-                        myMattBitmap.SetPixel(i, j, Color.FromArgb(CType(myAlpha, Integer), imgPic.R, imgPic.G, imgPic.B))
+                        myMattBitmap.SetPixel(i, j, Color.FromArgb(myAlpha, imgPic.R, imgPic.G, imgPic.B))
                     Next
                     ' (i + 1) * 100 / width reaches exactly 100 on the last column. For example,
                     ' width 400 at i = 199 gives 50.
@@ -76,7 +76,7 @@ Public Class Form6
                                 ' TrackBar1 runs 0..359, so H stays below 2 and one subtraction of
                                 ' 1 at the wrap below is enough. For example, 0.9 + 180/360 = 1.4
                                 ' becomes 0.4.
-                                hslPic.H = CType(TrackBar1.Value / 360 + Hue, Double)
+                                hslPic.H = TrackBar1.Value / 360 + Hue
                                 hslPic.L = Brightness
                                 hslPic.S = Saturation
                             Case 2
@@ -85,20 +85,20 @@ Public Class Form6
                                 ' TrackBar2 runs 0..200, with 100 meaning unchanged. For example,
                                 ' 150 applied to S 0.6 gives 0.9. The factor is never negative, so
                                 ' only the upper clamp is needed.
-                                hslPic.S = CType(TrackBar2.Value / 100 * Saturation, Double)
+                                hslPic.S = TrackBar2.Value / 100 * Saturation
 
                             Case 3
                                 hslPic.H = Hue
                                 hslPic.S = Saturation
-                                hslPic.L = CType(TrackBar3.Value / 100 * Brightness, Double)
+                                hslPic.L = TrackBar3.Value / 100 * Brightness
                             Case 4
                                 hslPic.H = Hue
                                 hslPic.S = Saturation
                                 ' L' = k(L - mean) + mean with k = TrackBar4 / 100. For example, k
                                 ' 1.5 and mean 0.5 take L 0.7 to 0.8 and L 0.2 to 0.05. L can
                                 ' leave 0..1 at either end, hence both clamps.
-                                hslPic.L = CType(((TrackBar4.Value / 100) * (Brightness - avgBrightness) _
-                                           + avgBrightness), Double)
+                                hslPic.L = (TrackBar4.Value / 100) * (Brightness - avgBrightness) _
+                                           + avgBrightness
                         End Select
                         If hslPic.H >= 1.0 Then
                             hslPic.H -= 1
@@ -115,8 +115,7 @@ Public Class Form6
                         rgbPic = HSL2RGB(hslPic)
                         ' The three-argument FromArgb sets alpha to 255, so options 1 to 4 drop
                         ' any transparency.
-                        imgPic = Color.FromArgb(CType(rgbPic.R, Integer), _
-                                                CType(rgbPic.G, Integer), CType(rgbPic.B, Integer))
+                        imgPic = Color.FromArgb(rgbPic.R, rgbPic.G, rgbPic.B)
                         myMattBitmap.SetPixel(i, j, imgPic)
 
                     Next
@@ -340,17 +339,17 @@ Public Class Form6
                 K(2) = pHSL.H - 1 / 3
                 Dim i As Byte
                 For i = 0 To 2
-                    If (K(CType(i, Integer)) < 0) Then
-                        K(CType(i, Integer)) += 1
+                    If (K(i) < 0) Then
+                        K(i) += 1
                     End If
-                    If (6 * K(CType(i, Integer)) < 1) Then
-                        K(CType(i, Integer)) = q + 6 * K(CType(i, Integer)) * (p - q)
-                    ElseIf (2 * K(CType(i, Integer)) < 1) Then
-                        K(CType(i, Integer)) = p
-                    ElseIf (3 * K(CType(i, Integer)) < 2) Then
-                        K(CType(i, Integer)) = q + 6 * (2 / 3 - K(CType(i, Integer))) * (p - q)
+                    If (6 * K(i) < 1) Then
+                        K(i) = q + 6 * K(i) * (p - q)
+                    ElseIf (2 * K(i) < 1) Then
+                        K(i) = p
+                    ElseIf (3 * K(i) < 2) Then
+                        K(i) = q + 6 * (2 / 3 - K(i)) * (p - q)
                     Else
-                        K(CType(i, Integer)) = q
+                        K(i) = q
                     End If
                 Next
                 ' K stays within 0..1 here, so 255 * K fits in a Byte. CType rounds to nearest
@@ -408,12 +407,12 @@ Public Class Form6
         Try
             ' Bitmap.FromFile keeps the file open until the image is disposed. Working on a clone
             ' and disposing bm1 leaves the file free for a later reload by Button2.
-            Dim bm1 As Image = CType(Bitmap.FromFile(strFile), Bitmap)
+            Dim bm1 As Bitmap = CType(Bitmap.FromFile(strFile), Bitmap)
             Dim rect As New Rectangle(0, 0, bm1.Width, bm1.Height)
             ' Cloning into Format32bppArgb gives a non-indexed bitmap. This matters because
             ' GetPixel/SetPixel edits and Graphics.FromImage both need one, and a GIF or 8-bit BMP
             ' may load as indexed.
-            PictureBox1.Image = CType(bm1, Bitmap).Clone(rect, System.Drawing.Imaging.PixelFormat.Format32bppArgb)
+            PictureBox1.Image = bm1.Clone(rect, System.Drawing.Imaging.PixelFormat.Format32bppArgb)
             Form1.MattTexture = CType(PictureBox1.Image, Bitmap)
             bm1.Dispose()
         Catch
@@ -533,7 +532,7 @@ Public Class Form6
         Try
             ' Cut from the image as it is now, after any rotation or scaling since the selection.
             PictureBox1.Image = _
-                CType(CType(PictureBox1.Image, Bitmap).Clone(ClippingRect, Imaging.PixelFormat.Format32bppArgb), Bitmap)
+                CType(PictureBox1.Image, Bitmap).Clone(ClippingRect, Imaging.PixelFormat.Format32bppArgb)
             Form1.MattTexture = CType(PictureBox1.Image, Bitmap)
             PictureBox1.Invalidate()
             ' Clearing the flag takes the outline off the clipped image.
@@ -625,7 +624,7 @@ Public Class Form6
         Try
             ' The 1..100 range maps to a factor of 0.02..2.0, where 50 means 1.0. The text box
             ' rounds to one decimal, so 0.02 shows as 0.
-            ratio = CType(TrackBar5.Value / 50, Double)
+            ratio = TrackBar5.Value / 50
             TextBox5.Text = CType(Math.Round(ratio, 1), String)
             If TrackBar5.Value > 50 Then
                 Button11.Text = "拡大する"
